@@ -1,0 +1,81 @@
+''' <summary>
+''' Holds one schedule row as typed values. Text passed in is converted once, here or in a
+''' setter, and an input that cannot be converted throws instead of being stored.
+''' </summary>
+Public Class RawPaymentDetail
+
+    Private Val1 As Integer
+    Private Val2 As Double
+    Private Val3 As Double
+    Private Val4 As Double
+    Private Val5 As Double
+    Private Val6 As Date
+
+    ''' <summary>
+    ''' The outstanding balance comes before the payment number in the argument list, unlike the
+    ''' field and property numbering, so callers must pass arguments in this order.
+    ''' </summary>
+    Sub New(ByVal tPaymentOS As Double, ByVal tPaymentNo As Integer, ByVal tPaymentAmount As Double, ByVal tPaymentCapital As Double, ByVal tPaymentInterest As Double, ByVal tPaydate As String)
+        Val1 = CInt(tPaymentNo)
+        Val2 = CDbl(tPaymentOS)
+        Val3 = CDbl(tPaymentAmount)
+        Val4 = CDbl(tPaymentCapital)
+        Val5 = CDbl(tPaymentInterest)
+        ' The date text is parsed with the current culture, so the same string can give a
+        ' different date on another machine.
+        Val6 = CDate(tPaydate)
+    End Sub
+
+    Public Property a1No() As Object
+        Get
+            Return Val1
+        End Get
+        Set(ByVal Value As Object)
+            ' CInt rounds halves to even, so 2.5 stores 2 and 3.5 stores 4.
+            Val1 = CInt(Value)
+        End Set
+    End Property
+
+    Public Property a3Amount() As Object
+        Get
+            Return Val3
+        End Get
+        Set(ByVal Value As Object)
+            Val3 = CDbl(Value)
+        End Set
+    End Property
+
+    Public Property a4Capital() As Object
+        Get
+            Return Val4
+        End Get
+        Set(ByVal Value As Object)
+            Val4 = CDbl(Value)
+        End Set
+    End Property
+
+    Public Property a5Interest() As Object
+        Get
+            Return Val5
+        End Get
+        Set(ByVal Value As Object)
+            Val5 = CDbl(Value)
+        End Set
+    End Property
+    Public Property a2OSAmount() As Object
+        Get
+            Return Val2
+        End Get
+        Set(ByVal Value As Object)
+            Val2 = CDbl(Value)
+        End Set
+    End Property
+    Public Property a6Paydate() As Object
+        Get
+            Return Val6
+        End Get
+        Set(ByVal Value As Object)
+            Val6 = CDate(Value)
+        End Set
+    End Property
+End Class
