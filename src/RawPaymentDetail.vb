@@ -23,7 +23,8 @@ Public Class RawPaymentDetail
         Val5 = CDbl(tPaymentInterest)
         ' The date text is parsed with the current culture, so the same string can give a
         ' different date on another machine.
-        Val6 = CDate(tPaydate)
+        ' An empty text, as when no future dates are shown, leaves the date unset.
+        If tPaydate <> "" Then Val6 = CDate(tPaydate)
     End Sub
 
     Public Property a1No() As Object
@@ -72,6 +73,7 @@ Public Class RawPaymentDetail
     End Property
     Public Property a6Paydate() As Object
         Get
+            If Val6 = Nothing Then Return ""
             Return Val6
         End Get
         Set(ByVal Value As Object)

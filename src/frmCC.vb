@@ -89,11 +89,11 @@ Public Class frmCC
         Call ShowStatusMessage("")
     End Sub
 
-    Private Sub txtPaymentDate_TextEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPaymentDate_TextEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPPaymentDate.Enter
         Call ShowStatusMessage("Enter the next payment due date in the format dd/mm/yyyy")
     End Sub
 
-    Private Sub txtPaymentDate_TextLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPaymentDate_TextLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPPaymentDate.Leave
         Call ShowStatusMessage("")
     End Sub
 
@@ -616,7 +616,7 @@ Public Class frmCC
                     .rbCalcFixedPayment.Checked = True
                     .rbCalcMinimumPayment.Checked = False
                 End If
-                If strSkipDec = "TRUE" Then
+                If strSkipDec.ToUpper = "TRUE" Then
                     .rbSkipDecemberNo.Checked = False
                     .rbSkipDecemberYes.Checked = True
                 Else
