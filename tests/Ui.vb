@@ -83,10 +83,12 @@ Module Ui
 
     Private Function Field(ByVal target As Object, ByVal name As String) As Object
         Dim type As Type = target.GetType()
-        Do Until type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
+        Dim info As FieldInfo = type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Do While info Is Nothing
             type = type.BaseType
+            info = type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
         Loop
-        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+        Return info.GetValue(target)
     End Function
 
     Function TempFile(ByVal name As String) As String

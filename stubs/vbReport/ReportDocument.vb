@@ -15,7 +15,7 @@ Public Class ReportDocument
     ''' <summary>Takes the columns from the public properties of the rows' class, in name order.</summary>
     Public Property AutoDiscover As Boolean
 
-    Private mColumns As Reflection.PropertyInfo() = {}
+    Private mColumns As Reflection.PropertyInfo()
     Private mNextRow As Integer
 
     Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
