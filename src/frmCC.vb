@@ -187,8 +187,8 @@ Public Class frmCC
             End If
             If (.rbFuturePaymentsYes.Checked) Then
                 ' When future dates are shown, this already clears bolFirstTime before the loop.
-                ' The first-row branch below is then skipped, and row n is dated n months after
-                ' the picker date.
+                ' The first-row branch below is then skipped, and row n is dated n - 1 months
+                ' after the picker date, so row 1 takes the picker date.
                 If (bolFirstTime) Then
                     dtPayDate = .DTPPaymentDate.Value                   'initial payment date
                     bolFirstTime = False
@@ -211,8 +211,9 @@ Public Class frmCC
             intTotalPayments = 0                                        'number of payments so far
             decPaymentTotal = 0                                         'calculate loop
 
-            ' The loop stops only once the balance is zero or below. Each pass is one month and
-            ' adds one row to the list view and to both ArrayLists.
+            ' The loop stops once the balance is zero or below, or before the first row when the
+            ' payment does not cover the month's interest. Each pass is one month and adds one
+            ' row to the list view and to both ArrayLists.
             Do Until decCurrentOSAmount <= 0
                 intMonthCount = intMonthCount + 1
                 ' When the percentage would come to less than the minimum amount, the minimum
@@ -235,6 +236,7 @@ Public Class frmCC
                 ' The capital part is what is left of the payment after interest. Only this part
                 ' reduces the balance.
                 decCapitalThisMonth = decPayment - decInterestThisMonth         'get reduction
+                If decCapitalThisMonth <= 0 Then Call ShowNoRepaymentMsg() : Exit Do 'the balance would never fall
                 decCurrentOSAmount = decCurrentOSAmount - decCapitalThisMonth   'deduct from amount outstanding
                 ' decRunningBalance adds up the capital paid, not what is still owed. It starts at
                 ' zero as an unassigned Decimal, so it ends equal to the starting balance minus
@@ -248,7 +250,7 @@ Public Class frmCC
                     Else
                         ' Each date is counted from the picker date, not from the previous row. A
                         ' month-end day cut short in one month does not carry into later months.
-                        strPayDate = Format(AddMonths(.DTPPaymentDate.Value, intMonthCount), "Short Date") 'date from variable
+                        strPayDate = Format(AddMonths(.DTPPaymentDate.Value, intMonthCount - 1), "Short Date") 'date from variable
                     End If
                 End If
                 intTotalPayments = intTotalPayments + 1                     'add to total payments
@@ -364,6 +366,7 @@ Public Class frmCC
                 End If
                 decInterestThisMonth = decInterest * decCurrentOSAmount 'calculate new interest to be paid this month
                 decCapitalThisMonth = decPayment - decInterestThisMonth 'calculate reduction in amount outstanding
+                If decCapitalThisMonth <= 0 Then Call ShowNoRepaymentMsg() : Exit Do 'the balance would never fall
                 decCurrentOSAmount = decCurrentOSAmount - decCapitalThisMonth 'reduce amount outstanding
                 decRunningBalance = decRunningBalance + decCapitalThisMonth 'running total of reductions
                 decInterestTotal = decInterestTotal + decInterestThisMonth  'running total of interest paid
@@ -422,8 +425,8 @@ Public Class frmCC
     End Sub
 
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        ' ValidateContents returns False when a required field is empty or below 0.01. Val turns
-        ' text that is not a number into 0, so such text is also refused.
+        ' ValidateContents returns False when a required field is empty, not a number or below
+        ' 0.01.
         If ValidateContents() = True Then               'See if we have criteria
             ' Both radio buttons are in pnlPayments and only one can be checked, so only one
             ' calculation runs.
@@ -466,25 +469,28 @@ Public Class frmCC
 
     ''' <summary>
     ''' There is no As clause, so this returns Object. It holds True only when all four required
-    ''' fields are at least 0.01.
+    ''' fields, and on fixed payments the fixed amount, are numbers of at least 0.01.
     ''' </summary>
     Private Function ValidateContents()
         With Me
             'Check for interest rate, minimum percentage, minimum amount and current outstanding amount.
             'All other data is secondary and optional.
-            If (.txtInterest.Text = vbNullString) Or _
+            If (Not IsNumeric(.txtInterest.Text)) Or _
                     (Val(.txtInterest.Text) < 0.01) Then
                 Return False
             End If
-            If (.txtMinimumPercentage.Text = vbNullString) Or _
+            If (Not IsNumeric(.txtMinimumPercentage.Text)) Or _
                     (Val(.txtMinimumPercentage.Text) < 0.01) Then
                 Return False
             End If
-            If (.txtMinimumAmount.Text = vbNullString) Or _
+            If (Not IsNumeric(.txtMinimumAmount.Text)) Or _
                     (Val(.txtMinimumAmount.Text) < 0.01) Then
                 Return False
             End If
-            If (Val(.txtCurrentOSAmount.Text) < 0.01) Then
+            If (Not IsNumeric(.txtCurrentOSAmount.Text)) Or (Val(.txtCurrentOSAmount.Text) < 0.01) Then
+                Return False
+            End If
+            If .rbCalcFixedPayment.Checked And ((Not IsNumeric(.txtMaximumAmount.Text)) Or (Val(.txtMaximumAmount.Text) < 0.01)) Then
                 Return False
             End If
         End With
@@ -562,6 +568,7 @@ Public Class frmCC
         Dim strOSAmt As String
         Dim strPayMin As String
         Dim strSkipDec As String
+        Dim strShowDate As String
 
         Try
             xmlr = New Xml.XmlTextReader(pFileName)
@@ -591,7 +598,7 @@ Public Class frmCC
                     ' different date or fail.
                     If xmlr.Name.Equals("NextDueDate") Then dtPayDate = CDate(xmlr.ReadElementString)
                     If xmlr.Name.Equals("ShowPaymentDates") Then
-                        Dim strShowDate As String = xmlr.ReadElementString
+                        strShowDate = xmlr.ReadElementString
                     End If
                     If xmlr.Name.Equals("MinimumPayments") Then strPayMin = xmlr.ReadElementString
                     If xmlr.Name.Equals("FixedMonthlyPayment") Then strFixedPayment = xmlr.ReadElementString
@@ -622,6 +629,13 @@ Public Class frmCC
                 Else
                     .rbSkipDecemberNo.Checked = True
                     .rbSkipDecemberYes.Checked = False
+                End If
+                If strShowDate.ToUpper = "TRUE" Then
+                    .rbFuturePaymentsNo.Checked = False
+                    .rbFuturePaymentsYes.Checked = True
+                Else
+                    .rbFuturePaymentsNo.Checked = True
+                    .rbFuturePaymentsYes.Checked = False
                 End If
 
             End With
@@ -937,8 +951,12 @@ Public Class frmCC
         Dim strMsg As String
         strMsg = ""
         strMsg = strMsg & "You need to supply a minimum about of information before we can calculate your payments." & ControlChars.CrLf & ControlChars.CrLf
-        strMsg = strMsg & "You must supply the Annual Interest Rate, Minimum Payment Percentage, Minimum Payment Amount, and an Outstanding Balance."
+        strMsg = strMsg & "You must supply the Annual Interest Rate, Minimum Payment Percentage, Minimum Payment Amount, and an Outstanding Balance (and a Fixed Payment when paying a fixed amount)."
         MessageBox.Show(strMsg, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Sub
+
+    Private Sub ShowNoRepaymentMsg()
+        MessageBox.Show("The monthly payment does not cover the monthly interest, so the balance would never be paid off.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click

@@ -46,7 +46,7 @@ Public Class JobTests
                     Assert.Equal({"Payment", "Payment", "Interest", "Capital Reduction", "Remaining Amount", "Payment Date"},
                                  form.lstBreakdown.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
                     Assert.Equal(59, form.lstBreakdown.Items.Count)
-                    Assert.Equal({"1", "£30.00", "£15.00", "£15.00", "£985.00", "15/02/2027"}, Cells(form.lstBreakdown.Items(0)))
+                    Assert.Equal({"1", "£30.00", "£15.00", "£15.00", "£985.00", "15/01/2027"}, Cells(form.lstBreakdown.Items(0)))
                     Assert.Equal("£0.00", form.lstBreakdown.Items(58).SubItems(4).Text)
                     Assert.Equal("59", form.lblValueNoOfPayments.Text)
                     Assert.Equal("£1,000.00", form.lblValueCapitalPaid.Text)
@@ -54,6 +54,11 @@ Public Class JobTests
                     Assert.Equal(59, form.aExportArray.Count)
                     Assert.True(form.MenuItem6.Enabled)
                     Assert.True(form.MenuItem7.Enabled)
+                    ' 1% of 5000 is 50, below the month's interest of 75, so the balance would only grow.
+                    form.txtMinimumPercentage.Text = "0.01"
+                    form.txtCurrentOSAmount.Text = "5000"
+                    Ui.Answer(AddressOf form.btnCalculate.PerformClick, Sub(box) Assert.Contains("interest", Ui.MessageOf(box)))
+                    Assert.Equal(0, form.lstBreakdown.Items.Count)
                 End Using
             End Sub)
     End Sub
@@ -70,6 +75,12 @@ Public Class JobTests
                     Assert.Equal({"1", "£50.00", "£15.00", "£35.00", "£965.00", "15/01/2027"}, Cells(form.lstBreakdown.Items(0)))
                     Assert.Equal("£1,000.00", form.lblValueCapitalPaid.Text)
                     Assert.Equal(form.lstBreakdown.Items.Count, form.aExportArray.Count)
+                    form.txtMinimumPercentage.Text = "0.01"
+                    form.txtMaximumAmount.Text = "10"
+                    Ui.Answer(AddressOf form.btnCalculate.PerformClick, Sub(box) Assert.Contains("interest", Ui.MessageOf(box)))
+                    Assert.Equal(0, form.lstBreakdown.Items.Count)
+                    form.txtMaximumAmount.Text = ""
+                    Ui.Answer(AddressOf form.btnCalculate.PerformClick, Sub(box) Assert.StartsWith("You need to supply", Ui.MessageOf(box)))
                     form.rbCalcMinimumPayment.Checked = True
                     Assert.False(form.txtMaximumAmount.Visible)
                 End Using
@@ -92,8 +103,8 @@ Public Class JobTests
                     Assert.Equal("1,30,15,15,985,", IO.File.ReadAllLines(file)(1))
                     form.rbFuturePaymentsYes.Checked = True
                     form.btnCalculate.PerformClick()
-                    Assert.Equal("15/02/2027", form.lstBreakdown.Items(0).SubItems(5).Text)
-                    Assert.Equal("15/12/2031", form.lstBreakdown.Items(58).SubItems(5).Text)
+                    Assert.Equal("15/01/2027", form.lstBreakdown.Items(0).SubItems(5).Text)
+                    Assert.Equal("15/11/2031", form.lstBreakdown.Items(58).SubItems(5).Text)
                 End Using
             End Sub)
     End Sub
@@ -151,7 +162,7 @@ Public Class JobTests
         Dim lines As String() = IO.File.ReadAllLines(file)
         Assert.Equal(60, lines.Length)
         Assert.Equal("Payment,Payment,Interest,Capital Reduction,Remaining Amount,Payment Date", lines(0))
-        Assert.Equal("1,30,15,15,985,15/02/2027 00:00:00", lines(1))
+        Assert.Equal("1,30,15,15,985,15/01/2027 00:00:00", lines(1))
     End Sub
 
     <Fact>

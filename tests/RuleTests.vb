@@ -39,7 +39,7 @@ Public Class RuleTests
                 Using form As frmCC = Ui.NewForm()
                     For Each field As TextBox In {form.txtInterest, form.txtMinimumPercentage, form.txtMinimumAmount, form.txtCurrentOSAmount}
                         Dim kept As String = field.Text
-                        For Each refused As String In {"", "0.009", "abc"}
+                        For Each refused As String In {"", "0.009", "abc", "5%"}
                             field.Text = refused
                             Ui.Answer(AddressOf form.btnCalculate.PerformClick, Sub(box) Assert.Equal("Information", box.Text))
                         Next
