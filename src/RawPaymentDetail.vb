@@ -16,11 +16,11 @@ Public Class RawPaymentDetail
     ''' field and property numbering, so callers must pass arguments in this order.
     ''' </summary>
     Sub New(ByVal tPaymentOS As Double, ByVal tPaymentNo As Integer, ByVal tPaymentAmount As Double, ByVal tPaymentCapital As Double, ByVal tPaymentInterest As Double, ByVal tPaydate As String)
-        Val1 = CInt(tPaymentNo)
-        Val2 = CDbl(tPaymentOS)
-        Val3 = CDbl(tPaymentAmount)
-        Val4 = CDbl(tPaymentCapital)
-        Val5 = CDbl(tPaymentInterest)
+        Val1 = tPaymentNo
+        Val2 = tPaymentOS
+        Val3 = tPaymentAmount
+        Val4 = tPaymentCapital
+        Val5 = tPaymentInterest
         ' The date text is parsed with the current culture, so the same string can give a
         ' different date on another machine.
         ' An empty text, as when no future dates are shown, leaves the date unset.

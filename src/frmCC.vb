@@ -859,7 +859,7 @@ Public Class frmCC
     ''' </summary>
     Private Function AddMonths(ByVal tStartDate As Date, ByVal tMonths As Integer)
         'ADDS THE NUMBER OF MONTHS TO A START DATE
-        Return DateAdd(DateInterval.Month, Val(CStr(tMonths)), CDate(CStr(tStartDate)))
+        Return DateAdd(DateInterval.Month, tMonths, tStartDate)
 
     End Function
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
@@ -895,10 +895,10 @@ Public Class frmCC
         With Me
             'get variables from screen
             strDescription = .txtDescription.Text       'CL-sh but not store
-            decAPR = .txtInterest.Text.ToString         'CL-s bot st
-            decMinPercent = .txtMinimumPercentage.Text.ToString 'CL-s bot st
-            decMinPayment = .txtMinimumAmount.Text.ToString     'CL-s bot st
-            decOSAmount = .txtCurrentOSAmount.Text.ToString     'CL-s bot st
+            decAPR = .txtInterest.Text                  'CL-s bot st
+            decMinPercent = .txtMinimumPercentage.Text          'CL-s bot st
+            decMinPayment = .txtMinimumAmount.Text              'CL-s bot st
+            decOSAmount = .txtCurrentOSAmount.Text              'CL-s bot st
             dtNextDueDate = .DTPPaymentDate.Value             'CL -s not st
             bolFuturePayments = .rbFuturePaymentsYes.Checked.ToString   'CL - show but not store
             bolPayMin = .rbCalcMinimumPayment.Checked.ToString          'CL - show but not store
@@ -906,7 +906,7 @@ Public Class frmCC
             If .rbCalcMinimumPayment.Checked = True Then
                 decFixedAmount = "0"
             Else
-                decFixedAmount = .txtMaximumAmount.Text.ToString        'CL-s bot st
+                decFixedAmount = .txtMaximumAmount.Text                 'CL-s bot st
             End If
             bolSkipDec = .rbSkipDecemberYes.Checked.ToString            'CL - show but not store
 
