@@ -141,13 +141,11 @@ Public Class frmCC
         Dim bolFirstTime As Boolean = True                          'determines if this is the first time through the loop.
 
         Dim decInterestTotal As Decimal                             'running total for interest paid
-        Dim decPaymentTotal As Decimal                              'running total for payment made
         Dim decPayment As Decimal                                   'the current calculated payment
         Dim decMinimumAmount As Decimal                             'the minimum amount that can be paid on a monthly basis
         Dim decMinimumPercentage As Decimal                         'the minimum percentage of the Outstanding amount that can be paid on a monthly basis
         Dim decCurrentOSAmount As Decimal                           'the current outstanding amount on the card
         Dim decInterest As Decimal                                  'the Annual Interest Rate (as a decimal)
-        Dim decInterestMonthly As Decimal                           'the monthly interest rate
         Dim decInterestThisMonth As Decimal                         'the amount of interest to be paid this month
         Dim decCapitalThisMonth As Decimal                          'the amount of reduction made this month
         Dim decRunningBalance As Decimal                            'the balance left to be repaid
@@ -155,7 +153,7 @@ Public Class frmCC
         Dim intTotalPayments As Integer                             'number of payments
         Dim intMonthCount As Integer                                'counts number of months passing
         Dim strPayDate As String                                    'payment date in string format.
-        Dim lviDetail As ListViewItem, subItem As ListViewItem      'Temp loading holders
+        Dim lviDetail As ListViewItem                               'Temp loading holder
         Dim pd As PaymentDetail                                     'Payment Detail object
         Dim rpd As RawPaymentDetail                                 'Raw Payment Detail object
 
@@ -209,7 +207,6 @@ Public Class frmCC
             decCapitalThisMonth = 0                                     'capital not yet calculated
             decInterestTotal = 0                                        'no money has yet been paid off
             intTotalPayments = 0                                        'number of payments so far
-            decPaymentTotal = 0                                         'calculate loop
 
             ' The loop stops once the balance is zero or below, or before the first row when the
             ' payment does not cover the month's interest. Each pass is one month and adds one
@@ -293,22 +290,19 @@ Public Class frmCC
         ''''''''''SECOND RAISON D'ETRE   
 
         Dim bolFirstTime As Boolean = True                  'determines if this is the first time through the loop.
-        Dim lviDetail As ListViewItem, subItem As ListViewItem 'Temp loading holders
+        Dim lviDetail As ListViewItem                       'Temp loading holder
 
 
         Dim decInterestTotal As Decimal                     'running total for interest paid
-        Dim decPaymentTotal As Decimal                      'running total for payments made
         Dim decPayment As Decimal                           'the amount being paid this month
         Dim decMinimumAmount As Decimal                     'the minimum amount that can be paid on a monthly basis
         Dim decMinimumPercentage As Decimal                 'the minimum percentage of the Outstanding amount that can be paid on a monthly basis
         Dim decFixedMonthlyAmount As Decimal                'the fixed monthly amount
         Dim decCurrentOSAmount As Decimal                   'the current outstanding amount on the card
         Dim decInterest As Decimal                          'the Annual Interest Rate (as a decimal)
-        Dim decInterestMonthly As Decimal                   'the monthly interest rate
         Dim decInterestThisMonth As Decimal                 'the amount of interest to be paid this month
         Dim decCapitalThisMonth As Decimal                  'the amount of reduction made this month
         Dim decRunningBalance As Decimal                    'the balance left to be repaid
-        Dim dtPayDate As DateTime                           'the date payment is due
         Dim intTotalPayments As Integer                     'how many payments have been made
         Dim intMonthCount As Integer                        'counts number of months passing
         Dim strPayDate As String                            'payment date in string format.
@@ -347,7 +341,6 @@ Public Class frmCC
             decCapitalThisMonth = 0                                     'capital not yet calculated
             decInterestTotal = 0                                        'no money has yet been paid off
             intTotalPayments = 0                                        'number of payments so far
-            decPaymentTotal = 0                                         'calculate loop
             decFixedMonthlyAmount = CDec(.txtMaximumAmount.Text)        'fixed monthly amount
 
             Do Until decCurrentOSAmount <= 0
@@ -662,7 +655,6 @@ Public Class frmCC
         Dim sfd As New SaveFileDialog               'dialog for saving
         Dim strFile As String                       'file name
 
-        Dim strDesc As String = strDescription
         Dim strAPR As String = decAPR.ToString()
         Dim strMinPercent As String = decMinPercent.ToString()
         Dim strMinPayment As String = decMinPayment.ToString()
@@ -670,7 +662,7 @@ Public Class frmCC
         Dim strDateDue As String = dtDateDue.ToString()
         Dim strShowPayDates As String = bolShowPayDates.ToString
         Dim strPayMin As String = bolPayMin.ToString()
-        Dim StrMinFixedAmt As String = decMinFixedAmt.ToString()
+        Dim strMinFixedAmt As String = decMinFixedAmt.ToString()
         Dim strSkipDec As String = bolSkipDec.ToString
 
         sfd.Filter = "XML files (*.xml)|*.xml|All files (*.*)|*.*"
@@ -717,8 +709,6 @@ Public Class frmCC
                 .WriteElementString("NextDueDate", strDateDue)
                 .WriteElementString("ShowPaymentDates", strShowPayDates)
                 .WriteElementString("MinimumPayments", strPayMin)
-                ' VB names are not case-sensitive, so strMinFixedAmt is the same local as
-                ' StrMinFixedAmt declared above.
                 .WriteElementString("FixedMonthlyPayment", strMinFixedAmt)
                 .WriteElementString("SkipDecemberPayments", strSkipDec)
 
@@ -736,12 +726,10 @@ Public Class frmCC
     Public Function ExportToFile()
         Dim objColumnHeader As ColumnHeader
         Dim blnFirstHeading As Boolean
-        Dim objListViewItem As ListViewItem
         Dim intTotalItems As Integer
         Dim intCount As Integer
         Dim objStreamWriter As IO.StreamWriter
         Dim objDialog As SaveFileDialog
-        Dim objColumnData As RawPaymentDetail
 
         objDialog = New SaveFileDialog
         objDialog.AddExtension = True
