@@ -81,7 +81,7 @@ Public Class frmCC
         Call ShowStatusMessage("")
     End Sub
 
-    Private Sub txtMimimumAmount_TextEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMinimumAmount.Enter
+    Private Sub txtMinimumAmount_TextEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMinimumAmount.Enter
         Call ShowStatusMessage("Enter the minimum amount payable if the percentage of the oustanding amount is less.")
     End Sub
 
@@ -870,38 +870,37 @@ Public Class frmCC
 
         'collates quote items and calls write routine
         Dim strDescription As String = ""       '
-        Dim decAPR As String = "0"
-        Dim decMinPercent As String = "0"
-        Dim decMinPayment As String = "0"
-        Dim decOSAmount As String = "0"
+        Dim strAPR As String = "0"
+        Dim strMinPercent As String = "0"
+        Dim strMinPayment As String = "0"
+        Dim strOSAmount As String = "0"
         Dim dtNextDueDate As Date               '
-        Dim bolFuturePayments As String = "FALSE"
-        Dim bolPayMin As String = "FALSE"
-        Dim decFixedAmount As String = "0"
-        Dim bolSkipDec As String = "FALSE"     '
+        Dim bolFuturePayments As Boolean = False
+        Dim bolPayMin As Boolean = False
+        Dim strFixedAmount As String = "0"
+        Dim bolSkipDec As Boolean = False     '
 
         With Me
             'get variables from screen
             strDescription = .txtDescription.Text       'CL-sh but not store
-            decAPR = .txtInterest.Text                  'CL-s bot st
-            decMinPercent = .txtMinimumPercentage.Text          'CL-s bot st
-            decMinPayment = .txtMinimumAmount.Text              'CL-s bot st
-            decOSAmount = .txtCurrentOSAmount.Text              'CL-s bot st
+            strAPR = .txtInterest.Text                  'CL-s bot st
+            strMinPercent = .txtMinimumPercentage.Text          'CL-s bot st
+            strMinPayment = .txtMinimumAmount.Text              'CL-s bot st
+            strOSAmount = .txtCurrentOSAmount.Text              'CL-s bot st
             dtNextDueDate = .DTPPaymentDate.Value             'CL -s not st
-            bolFuturePayments = .rbFuturePaymentsYes.Checked.ToString   'CL - show but not store
-            bolPayMin = .rbCalcMinimumPayment.Checked.ToString          'CL - show but not store
+            bolFuturePayments = .rbFuturePaymentsYes.Checked            'CL - show but not store
+            bolPayMin = .rbCalcMinimumPayment.Checked                   'CL - show but not store
             ' In minimum mode the fixed amount is saved as 0, whatever the hidden text box holds.
             If .rbCalcMinimumPayment.Checked = True Then
-                decFixedAmount = "0"
+                strFixedAmount = "0"
             Else
-                decFixedAmount = .txtMaximumAmount.Text                 'CL-s bot st
+                strFixedAmount = .txtMaximumAmount.Text                 'CL-s bot st
             End If
-            bolSkipDec = .rbSkipDecemberYes.Checked.ToString            'CL - show but not store
+            bolSkipDec = .rbSkipDecemberYes.Checked                     'CL - show but not store
 
         End With
 
-        ' CBool reads the "True" and "False" strings from Boolean.ToString above.
-        Call WriteQuote(strDescription, CDec(decAPR), CDec(decMinPercent), CDec(decMinPayment), CDec(decOSAmount), dtNextDueDate, CBool(bolFuturePayments), CBool(bolPayMin), CDec(decFixedAmount), CBool(bolSkipDec))  'xml
+        Call WriteQuote(strDescription, CDec(strAPR), CDec(strMinPercent), CDec(strMinPayment), CDec(strOSAmount), dtNextDueDate, bolFuturePayments, bolPayMin, CDec(strFixedAmount), bolSkipDec)  'xml
 
     End Sub
 
