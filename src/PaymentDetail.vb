@@ -3,68 +3,66 @@
 ''' exactly as the caller formatted them.
 ''' </summary>
 Public Class PaymentDetail
-    Private str1, str2, str3, str4, str5, str6 As String
-    'str1 = Payment No, str2 = Outstanding Amount, str3 = Payment Amount, str4 = Capital
-    'str5 = Interest, str6 = PayDate
+    Private strNo, strOSAmount, strAmount, strCapital, strInterest, strPaydate As String
     Sub New(ByVal tPaymentOS As String, ByVal tPaymentNo As String, ByVal tPaymentAmount As String, ByVal tPaymentCapital As String, ByVal tPaymentInterest As String, ByVal tPaydate As String)
-        str1 = tPaymentNo
-        str2 = tPaymentOS
-        str3 = tPaymentAmount
-        str4 = tPaymentCapital
-        str5 = tPaymentInterest
-        str6 = tPaydate
+        strNo = tPaymentNo
+        strOSAmount = tPaymentOS
+        strAmount = tPaymentAmount
+        strCapital = tPaymentCapital
+        strInterest = tPaymentInterest
+        strPaydate = tPaydate
     End Sub
 
     Public Property a1No() As Object
         Get
-            Return str1
+            Return strNo
         End Get
         Set(ByVal Value As Object)
             ' Setting a number or date converts it to text using the current culture's format.
-            str1 = CStr(Value)
+            strNo = CStr(Value)
         End Set
     End Property
 
     Public Property a3Amount() As Object
         Get
-            Return str3
+            Return strAmount
         End Get
         Set(ByVal Value As Object)
-            str3 = CStr(Value)
+            strAmount = CStr(Value)
         End Set
     End Property
 
     Public Property a4Capital() As Object
         Get
-            Return str4
+            Return strCapital
         End Get
         Set(ByVal Value As Object)
-            str4 = CStr(Value)
+            strCapital = CStr(Value)
         End Set
     End Property
 
     Public Property a5Interest() As Object
         Get
-            Return str5
+            Return strInterest
         End Get
         Set(ByVal Value As Object)
-            str5 = CStr(Value)
+            strInterest = CStr(Value)
         End Set
     End Property
     Public Property a2OSAmount() As Object
         Get
-            Return str2
+            Return strOSAmount
         End Get
         Set(ByVal Value As Object)
-            str2 = CStr(Value)
+            strOSAmount = CStr(Value)
         End Set
     End Property
     Public Property a6Paydate() As Object
         Get
-            Return str6
+            Return strPaydate
         End Get
         Set(ByVal Value As Object)
-            str6 = CStr(Value)
+            strPaydate = CStr(Value)
         End Set
     End Property
 End Class

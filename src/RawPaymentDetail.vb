@@ -4,80 +4,80 @@
 ''' </summary>
 Public Class RawPaymentDetail
 
-    Private Val1 As Integer
-    Private Val2 As Double
-    Private Val3 As Double
-    Private Val4 As Double
-    Private Val5 As Double
-    Private Val6 As Date
+    Private intNo As Integer
+    Private dblOSAmount As Double
+    Private dblAmount As Double
+    Private dblCapital As Double
+    Private dblInterest As Double
+    Private dtPaydate As Date
 
     ''' <summary>
     ''' The outstanding balance comes before the payment number in the argument list, unlike the
-    ''' field and property numbering, so callers must pass arguments in this order.
+    ''' property numbering, so callers must pass arguments in this order.
     ''' </summary>
     Sub New(ByVal tPaymentOS As Double, ByVal tPaymentNo As Integer, ByVal tPaymentAmount As Double, ByVal tPaymentCapital As Double, ByVal tPaymentInterest As Double, ByVal tPaydate As String)
-        Val1 = tPaymentNo
-        Val2 = tPaymentOS
-        Val3 = tPaymentAmount
-        Val4 = tPaymentCapital
-        Val5 = tPaymentInterest
+        intNo = tPaymentNo
+        dblOSAmount = tPaymentOS
+        dblAmount = tPaymentAmount
+        dblCapital = tPaymentCapital
+        dblInterest = tPaymentInterest
         ' The date text is parsed with the current culture, so the same string can give a
         ' different date on another machine.
         ' An empty text, as when no future dates are shown, leaves the date unset.
-        If tPaydate <> "" Then Val6 = CDate(tPaydate)
+        If tPaydate <> "" Then dtPaydate = CDate(tPaydate)
     End Sub
 
     Public Property a1No() As Object
         Get
-            Return Val1
+            Return intNo
         End Get
         Set(ByVal Value As Object)
             ' CInt rounds halves to even, so 2.5 stores 2 and 3.5 stores 4.
-            Val1 = CInt(Value)
+            intNo = CInt(Value)
         End Set
     End Property
 
     Public Property a3Amount() As Object
         Get
-            Return Val3
+            Return dblAmount
         End Get
         Set(ByVal Value As Object)
-            Val3 = CDbl(Value)
+            dblAmount = CDbl(Value)
         End Set
     End Property
 
     Public Property a4Capital() As Object
         Get
-            Return Val4
+            Return dblCapital
         End Get
         Set(ByVal Value As Object)
-            Val4 = CDbl(Value)
+            dblCapital = CDbl(Value)
         End Set
     End Property
 
     Public Property a5Interest() As Object
         Get
-            Return Val5
+            Return dblInterest
         End Get
         Set(ByVal Value As Object)
-            Val5 = CDbl(Value)
+            dblInterest = CDbl(Value)
         End Set
     End Property
     Public Property a2OSAmount() As Object
         Get
-            Return Val2
+            Return dblOSAmount
         End Get
         Set(ByVal Value As Object)
-            Val2 = CDbl(Value)
+            dblOSAmount = CDbl(Value)
         End Set
     End Property
     Public Property a6Paydate() As Object
         Get
-            If Val6 = Nothing Then Return ""
-            Return Val6
+            If dtPaydate = Nothing Then Return ""
+            Return dtPaydate
         End Get
         Set(ByVal Value As Object)
-            Val6 = CDate(Value)
+            dtPaydate = CDate(Value)
         End Set
     End Property
 End Class
